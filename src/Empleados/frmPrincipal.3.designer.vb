@@ -1,0 +1,45 @@
+Namespace Empleados
+Partial Class frmPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lb_poblacion As System.Windows.Forms.Label
+    Friend WithEvents txt_cp As System.Windows.Forms.TextBox
+    Friend WithEvents PostalCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents txt_provincia As System.Windows.Forms.TextBox
+    Friend WithEvents lb_provincia As System.Windows.Forms.Label
+    Friend WithEvents txt_nif As System.Windows.Forms.TextBox
+    Friend WithEvents NifLabel As System.Windows.Forms.Label
+    Friend WithEvents txt_nombre As System.Windows.Forms.TextBox
+    Friend WithEvents lb_nombre As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelTeclado As System.Windows.Forms.Panel
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents ButtonNine As System.Windows.Forms.Button
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents ButtonFive As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button32 As System.Windows.Forms.Button
+    Friend WithEvents Button0 As System.Windows.Forms.Button
+    Friend WithEvents Button33 As System.Windows.Forms.Button
+    Friend WithEvents ButtonCe As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+End Class
+End Namespace
