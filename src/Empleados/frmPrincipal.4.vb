@@ -47,7 +47,7 @@ Partial Public Class frmPrincipal
         txt_observaciones.BackColor = color_foco
     End Sub
 
-    Private Sub CheckLicenseOnLoad(sender As Object, e As EventArgs)
+    Private Sub CheckLicenseOnLoad(sender As Object, e As EventArgs) Handles MyBase.Load
         If IsLicenseValid() = False Then
             Dim frm As New frmModCaducado(_conexionOleDb, _avisoClave, _avisoTexto, _redimensionador, _avisoOrigen)
             Dim i As Windows.Forms.DialogResult = frm.ShowDialog()
@@ -58,6 +58,15 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
+
+    ' Mono's Form.SetVisibleCore reads Handle after Load when the form starts maximized; once the
+    ' licence check has closed the form in Load, that read throws on the disposed form.
+    Protected Overrides Sub SetVisibleCore(value As Boolean)
+        Try
+            MyBase.SetVisibleCore(value)
+        Catch ex As ObjectDisposedException When IsDisposed
+        End Try
+    End Sub
 
     Private Function IsLicenseValid() As Boolean
         Dim tlic As String = _licenseChecker.ObtenerTipoLic()
@@ -147,7 +156,7 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub OnFormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub OnFormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         _instance = Nothing
     End Sub
 
@@ -199,6 +208,8 @@ Partial Public Class frmPrincipal
         Me.color_foco = _colorizer.ObtenerColor_Foco
         Me.color_barra = _colorizer.ObtenerColor_Barras
 
+        PantallaInicial()
+        deshabilitardatos()
     End Sub
 
     Private Sub ApplyTranslation()

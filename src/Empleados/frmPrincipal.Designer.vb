@@ -25,24 +25,24 @@ Partial Class frmPrincipal
         Me.PanelFondo = New System.Windows.Forms.Panel()
         Me.LineaHorizontal1 = New LineaHorizontal.LineaHorizontal()
         Me.PanelTeclado = New System.Windows.Forms.Panel()
-        Me.Button8 = New System.Windows.Forms.Button()
+        Me.bt_8 = New System.Windows.Forms.Button()
         Me.Button24 = New System.Windows.Forms.Button()
-        Me.ButtonNine = New System.Windows.Forms.Button()
+        Me.bt_9 = New System.Windows.Forms.Button()
         Me.Button25 = New System.Windows.Forms.Button()
-        Me.Button6 = New System.Windows.Forms.Button()
+        Me.bt_6 = New System.Windows.Forms.Button()
         Me.Button26 = New System.Windows.Forms.Button()
-        Me.ButtonFive = New System.Windows.Forms.Button()
+        Me.bt_5 = New System.Windows.Forms.Button()
         Me.Button27 = New System.Windows.Forms.Button()
-        Me.Button4 = New System.Windows.Forms.Button()
+        Me.bt_4 = New System.Windows.Forms.Button()
         Me.Button28 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button7 = New System.Windows.Forms.Button()
+        Me.bt_1 = New System.Windows.Forms.Button()
+        Me.bt_2 = New System.Windows.Forms.Button()
+        Me.bt_3 = New System.Windows.Forms.Button()
+        Me.bt_7 = New System.Windows.Forms.Button()
         Me.Button32 = New System.Windows.Forms.Button()
-        Me.Button0 = New System.Windows.Forms.Button()
+        Me.bt_0 = New System.Windows.Forms.Button()
         Me.Button33 = New System.Windows.Forms.Button()
-        Me.ButtonCe = New System.Windows.Forms.Button()
+        Me.bt_ce = New System.Windows.Forms.Button()
         Me.Button11 = New System.Windows.Forms.Button()
         Me.Button13 = New System.Windows.Forms.Button()
         Me.Button10 = New System.Windows.Forms.Button()
@@ -364,24 +364,24 @@ Partial Class frmPrincipal
         '
         'PanelTeclado
         '
-        Me.PanelTeclado.Controls.Add(Me.Button8)
+        Me.PanelTeclado.Controls.Add(Me.bt_8)
         Me.PanelTeclado.Controls.Add(Me.Button24)
-        Me.PanelTeclado.Controls.Add(Me.ButtonNine)
+        Me.PanelTeclado.Controls.Add(Me.bt_9)
         Me.PanelTeclado.Controls.Add(Me.Button25)
-        Me.PanelTeclado.Controls.Add(Me.Button6)
+        Me.PanelTeclado.Controls.Add(Me.bt_6)
         Me.PanelTeclado.Controls.Add(Me.Button26)
-        Me.PanelTeclado.Controls.Add(Me.ButtonFive)
+        Me.PanelTeclado.Controls.Add(Me.bt_5)
         Me.PanelTeclado.Controls.Add(Me.Button27)
-        Me.PanelTeclado.Controls.Add(Me.Button4)
+        Me.PanelTeclado.Controls.Add(Me.bt_4)
         Me.PanelTeclado.Controls.Add(Me.Button28)
-        Me.PanelTeclado.Controls.Add(Me.Button1)
-        Me.PanelTeclado.Controls.Add(Me.Button2)
-        Me.PanelTeclado.Controls.Add(Me.Button3)
-        Me.PanelTeclado.Controls.Add(Me.Button7)
+        Me.PanelTeclado.Controls.Add(Me.bt_1)
+        Me.PanelTeclado.Controls.Add(Me.bt_2)
+        Me.PanelTeclado.Controls.Add(Me.bt_3)
+        Me.PanelTeclado.Controls.Add(Me.bt_7)
         Me.PanelTeclado.Controls.Add(Me.Button32)
-        Me.PanelTeclado.Controls.Add(Me.Button0)
+        Me.PanelTeclado.Controls.Add(Me.bt_0)
         Me.PanelTeclado.Controls.Add(Me.Button33)
-        Me.PanelTeclado.Controls.Add(Me.ButtonCe)
+        Me.PanelTeclado.Controls.Add(Me.bt_ce)
         Me.PanelTeclado.Controls.Add(Me.Button11)
         Me.PanelTeclado.Controls.Add(Me.Button13)
         Me.PanelTeclado.Controls.Add(Me.Button10)
@@ -413,17 +413,17 @@ Partial Class frmPrincipal
         Me.PanelTeclado.Size = New System.Drawing.Size(1018, 181)
         Me.PanelTeclado.TabIndex = 362
         '
-        'Button8
+        'bt_8
         '
-        Me.Button8.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button8.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button8.Image = CType(resources.GetObject("bt_8.Image"), System.Drawing.Image)
-        Me.Button8.Location = New System.Drawing.Point(822, 1)
-        Me.Button8.Name = "bt_8"
-        Me.Button8.Size = New System.Drawing.Size(60, 60)
-        Me.Button8.TabIndex = 263
-        Me.Button8.Tag = "8"
-        Me.Button8.UseVisualStyleBackColor = True
+        Me.bt_8.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_8.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_8.Image = CType(resources.GetObject("bt_8.Image"), System.Drawing.Image)
+        Me.bt_8.Location = New System.Drawing.Point(822, 1)
+        Me.bt_8.Name = "bt_8"
+        Me.bt_8.Size = New System.Drawing.Size(60, 60)
+        Me.bt_8.TabIndex = 263
+        Me.bt_8.Tag = "8"
+        Me.bt_8.UseVisualStyleBackColor = True
         '
         'Button24
         '
@@ -437,17 +437,17 @@ Partial Class frmPrincipal
         Me.Button24.Text = "M"
         Me.Button24.UseVisualStyleBackColor = True
         '
-        'ButtonNine
+        'bt_9
         '
-        Me.ButtonNine.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ButtonNine.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ButtonNine.Image = CType(resources.GetObject("bt_9.Image"), System.Drawing.Image)
-        Me.ButtonNine.Location = New System.Drawing.Point(881, 1)
-        Me.ButtonNine.Name = "bt_9"
-        Me.ButtonNine.Size = New System.Drawing.Size(60, 60)
-        Me.ButtonNine.TabIndex = 264
-        Me.ButtonNine.Tag = "9"
-        Me.ButtonNine.UseVisualStyleBackColor = True
+        Me.bt_9.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_9.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_9.Image = CType(resources.GetObject("bt_9.Image"), System.Drawing.Image)
+        Me.bt_9.Location = New System.Drawing.Point(881, 1)
+        Me.bt_9.Name = "bt_9"
+        Me.bt_9.Size = New System.Drawing.Size(60, 60)
+        Me.bt_9.TabIndex = 264
+        Me.bt_9.Tag = "9"
+        Me.bt_9.UseVisualStyleBackColor = True
         '
         'Button25
         '
@@ -461,17 +461,17 @@ Partial Class frmPrincipal
         Me.Button25.Text = "W"
         Me.Button25.UseVisualStyleBackColor = True
         '
-        'Button6
+        'bt_6
         '
-        Me.Button6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button6.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button6.Image = CType(resources.GetObject("bt_6.Image"), System.Drawing.Image)
-        Me.Button6.Location = New System.Drawing.Point(881, 60)
-        Me.Button6.Name = "bt_6"
-        Me.Button6.Size = New System.Drawing.Size(60, 60)
-        Me.Button6.TabIndex = 265
-        Me.Button6.Tag = "6"
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.bt_6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_6.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_6.Image = CType(resources.GetObject("bt_6.Image"), System.Drawing.Image)
+        Me.bt_6.Location = New System.Drawing.Point(881, 60)
+        Me.bt_6.Name = "bt_6"
+        Me.bt_6.Size = New System.Drawing.Size(60, 60)
+        Me.bt_6.TabIndex = 265
+        Me.bt_6.Tag = "6"
+        Me.bt_6.UseVisualStyleBackColor = True
         '
         'Button26
         '
@@ -485,17 +485,17 @@ Partial Class frmPrincipal
         Me.Button26.Text = "N"
         Me.Button26.UseVisualStyleBackColor = True
         '
-        'ButtonFive
+        'bt_5
         '
-        Me.ButtonFive.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ButtonFive.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ButtonFive.Image = CType(resources.GetObject("bt_5.Image"), System.Drawing.Image)
-        Me.ButtonFive.Location = New System.Drawing.Point(822, 60)
-        Me.ButtonFive.Name = "bt_5"
-        Me.ButtonFive.Size = New System.Drawing.Size(60, 60)
-        Me.ButtonFive.TabIndex = 266
-        Me.ButtonFive.Tag = "5"
-        Me.ButtonFive.UseVisualStyleBackColor = True
+        Me.bt_5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_5.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_5.Image = CType(resources.GetObject("bt_5.Image"), System.Drawing.Image)
+        Me.bt_5.Location = New System.Drawing.Point(822, 60)
+        Me.bt_5.Name = "bt_5"
+        Me.bt_5.Size = New System.Drawing.Size(60, 60)
+        Me.bt_5.TabIndex = 266
+        Me.bt_5.Tag = "5"
+        Me.bt_5.UseVisualStyleBackColor = True
         '
         'Button27
         '
@@ -509,17 +509,17 @@ Partial Class frmPrincipal
         Me.Button27.Text = "B"
         Me.Button27.UseVisualStyleBackColor = True
         '
-        'Button4
+        'bt_4
         '
-        Me.Button4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button4.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button4.Image = CType(resources.GetObject("bt_4.Image"), System.Drawing.Image)
-        Me.Button4.Location = New System.Drawing.Point(763, 60)
-        Me.Button4.Name = "bt_4"
-        Me.Button4.Size = New System.Drawing.Size(60, 60)
-        Me.Button4.TabIndex = 267
-        Me.Button4.Tag = "4"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.bt_4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_4.Image = CType(resources.GetObject("bt_4.Image"), System.Drawing.Image)
+        Me.bt_4.Location = New System.Drawing.Point(763, 60)
+        Me.bt_4.Name = "bt_4"
+        Me.bt_4.Size = New System.Drawing.Size(60, 60)
+        Me.bt_4.TabIndex = 267
+        Me.bt_4.Tag = "4"
+        Me.bt_4.UseVisualStyleBackColor = True
         '
         'Button28
         '
@@ -533,53 +533,53 @@ Partial Class frmPrincipal
         Me.Button28.Text = "V"
         Me.Button28.UseVisualStyleBackColor = True
         '
-        'Button1
+        'bt_1
         '
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Image = CType(resources.GetObject("bt_1.Image"), System.Drawing.Image)
-        Me.Button1.Location = New System.Drawing.Point(763, 119)
-        Me.Button1.Name = "bt_1"
-        Me.Button1.Size = New System.Drawing.Size(60, 60)
-        Me.Button1.TabIndex = 268
-        Me.Button1.Tag = "1"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.bt_1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_1.Image = CType(resources.GetObject("bt_1.Image"), System.Drawing.Image)
+        Me.bt_1.Location = New System.Drawing.Point(763, 119)
+        Me.bt_1.Name = "bt_1"
+        Me.bt_1.Size = New System.Drawing.Size(60, 60)
+        Me.bt_1.TabIndex = 268
+        Me.bt_1.Tag = "1"
+        Me.bt_1.UseVisualStyleBackColor = True
         '
-        'Button2
+        'bt_2
         '
-        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button2.Image = CType(resources.GetObject("bt_2.Image"), System.Drawing.Image)
-        Me.Button2.Location = New System.Drawing.Point(822, 119)
-        Me.Button2.Name = "bt_2"
-        Me.Button2.Size = New System.Drawing.Size(60, 60)
-        Me.Button2.TabIndex = 269
-        Me.Button2.Tag = "2"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.bt_2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_2.Image = CType(resources.GetObject("bt_2.Image"), System.Drawing.Image)
+        Me.bt_2.Location = New System.Drawing.Point(822, 119)
+        Me.bt_2.Name = "bt_2"
+        Me.bt_2.Size = New System.Drawing.Size(60, 60)
+        Me.bt_2.TabIndex = 269
+        Me.bt_2.Tag = "2"
+        Me.bt_2.UseVisualStyleBackColor = True
         '
-        'Button3
+        'bt_3
         '
-        Me.Button3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button3.Image = CType(resources.GetObject("bt_3.Image"), System.Drawing.Image)
-        Me.Button3.Location = New System.Drawing.Point(881, 119)
-        Me.Button3.Name = "bt_3"
-        Me.Button3.Size = New System.Drawing.Size(60, 60)
-        Me.Button3.TabIndex = 270
-        Me.Button3.Tag = "3"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.bt_3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_3.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_3.Image = CType(resources.GetObject("bt_3.Image"), System.Drawing.Image)
+        Me.bt_3.Location = New System.Drawing.Point(881, 119)
+        Me.bt_3.Name = "bt_3"
+        Me.bt_3.Size = New System.Drawing.Size(60, 60)
+        Me.bt_3.TabIndex = 270
+        Me.bt_3.Tag = "3"
+        Me.bt_3.UseVisualStyleBackColor = True
         '
-        'Button7
+        'bt_7
         '
-        Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button7.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button7.Image = CType(resources.GetObject("bt_7.Image"), System.Drawing.Image)
-        Me.Button7.Location = New System.Drawing.Point(763, 1)
-        Me.Button7.Name = "bt_7"
-        Me.Button7.Size = New System.Drawing.Size(60, 60)
-        Me.Button7.TabIndex = 271
-        Me.Button7.Tag = "7"
-        Me.Button7.UseVisualStyleBackColor = True
+        Me.bt_7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_7.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_7.Image = CType(resources.GetObject("bt_7.Image"), System.Drawing.Image)
+        Me.bt_7.Location = New System.Drawing.Point(763, 1)
+        Me.bt_7.Name = "bt_7"
+        Me.bt_7.Size = New System.Drawing.Size(60, 60)
+        Me.bt_7.TabIndex = 271
+        Me.bt_7.Tag = "7"
+        Me.bt_7.UseVisualStyleBackColor = True
         '
         'Button32
         '
@@ -593,17 +593,17 @@ Partial Class frmPrincipal
         Me.Button32.Text = "E"
         Me.Button32.UseVisualStyleBackColor = True
         '
-        'Button0
+        'bt_0
         '
-        Me.Button0.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button0.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button0.Image = CType(resources.GetObject("bt_0.Image"), System.Drawing.Image)
-        Me.Button0.Location = New System.Drawing.Point(940, 1)
-        Me.Button0.Name = "bt_0"
-        Me.Button0.Size = New System.Drawing.Size(60, 119)
-        Me.Button0.TabIndex = 272
-        Me.Button0.Tag = "0"
-        Me.Button0.UseVisualStyleBackColor = True
+        Me.bt_0.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_0.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_0.Image = CType(resources.GetObject("bt_0.Image"), System.Drawing.Image)
+        Me.bt_0.Location = New System.Drawing.Point(940, 1)
+        Me.bt_0.Name = "bt_0"
+        Me.bt_0.Size = New System.Drawing.Size(60, 119)
+        Me.bt_0.TabIndex = 272
+        Me.bt_0.Tag = "0"
+        Me.bt_0.UseVisualStyleBackColor = True
         '
         'Button33
         '
@@ -617,17 +617,17 @@ Partial Class frmPrincipal
         Me.Button33.Text = "R"
         Me.Button33.UseVisualStyleBackColor = True
         '
-        'ButtonCe
+        'bt_ce
         '
-        Me.ButtonCe.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ButtonCe.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ButtonCe.Location = New System.Drawing.Point(940, 119)
-        Me.ButtonCe.Name = "bt_ce"
-        Me.ButtonCe.Size = New System.Drawing.Size(60, 60)
-        Me.ButtonCe.TabIndex = 273
-        Me.ButtonCe.Tag = "CE"
-        Me.ButtonCe.Text = "CE"
-        Me.ButtonCe.UseVisualStyleBackColor = True
+        Me.bt_ce.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.bt_ce.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bt_ce.Location = New System.Drawing.Point(940, 119)
+        Me.bt_ce.Name = "bt_ce"
+        Me.bt_ce.Size = New System.Drawing.Size(60, 60)
+        Me.bt_ce.TabIndex = 273
+        Me.bt_ce.Tag = "CE"
+        Me.bt_ce.Text = "CE"
+        Me.bt_ce.UseVisualStyleBackColor = True
         '
         'Button11
         '

@@ -20,6 +20,13 @@ Partial Public Class frmPrincipal
     Dim _avisoClave As String
     Dim _avisoTexto As String
     Dim _avisoOrigen As String
+    Dim _eliminarPendiente As Boolean
+    Dim _nombreEmpleado As String
+
+    Const COMANDO_INSERT As String = "NUEVO"
+    Const COMANDO_UPDATE As String = "EDITAR"
+    Const TABLE_EMPLEADO As String = "Empleados"
+    Const PATH_IMAGEN_EMPLEADO As String = "/Imagenes/"
 
     Public color_resalto As Color
     Public color_boton As Color
@@ -27,6 +34,15 @@ Partial Public Class frmPrincipal
 
     Friend WithEvents chkNivelAcceso As System.Windows.Forms.CheckBox
     Friend WithEvents chkControlHorario As System.Windows.Forms.CheckBox
+
+    Public Sub New(conexion As OleDb.OleDbConnection, disco As String, proc As String, idiomaTrad As String)
+        InitializeComponent()
+        _conexionOleDb = conexion
+        _conexion = New ConexionNet(conexion)
+        _licenseChecker = New Utilidades1Net(disco, proc)
+        _colorizer = New ColorearNet
+        _avisoOrigen = idiomaTrad
+    End Sub
 
     '********************************************************************************
     '******************************* MODIFICAR DATOS EMPLEADOS**************************************
@@ -194,6 +210,76 @@ Partial Public Class frmPrincipal
         PantallaInicial()
         deshabilitardatos()
     End Sub
+
+    '********************************************************************************
+    '******************************* PANTALLA INICIAL **************************************
+    '********************************************************************************
+    ''' <summary>
+    ''' New, modify and delete shown, accept and cancel hidden; the panel holds one button per
+    ''' employee not deleted, and the default employee is loaded.
+    ''' </summary>
+    Public Sub PantallaInicial()
+        cmdnuevo.Visible = True
+        cmdmodificar.Visible = True
+        cmdeliminar.Visible = True
+        bt_aceptar.Visible = False
+        bt_cancelar.Visible = False
+
+        PanelTactil_empleados.Controls.Clear()
+        Dim dtr As DataTableReader = _conexion.ConsultaBD_DataTableReader("select IDEmpleado, Nombre, ColorEmpleado from " & TABLE_EMPLEADO & " where Borrado = 0 order by IDEmpleado")
+        Do While dtr.Read()
+            Dim boton As New Button
+            boton.Size = New Size(110, 90)
+            boton.Text = dtr("Nombre").ToString
+            boton.Tag = dtr("IDEmpleado").ToString
+            If dtr("ColorEmpleado").ToString.Length > 0 Then
+                boton.BackColor = Color.FromArgb(255, Color.FromArgb(dtr("ColorEmpleado")))
+            Else
+                boton.BackColor = color_boton
+            End If
+            AddHandler boton.Click, AddressOf OnEmpleadoClick
+            PanelTactil_empleados.Controls.Add(boton)
+        Loop
+        dtr.Close()
+
+        _idEmpleado = ""
+        cargardatosempleadoseleccionado()
+    End Sub
+
+    Private Sub OnEmpleadoClick(sender As Object, e As EventArgs)
+        _idEmpleado = sender.Tag
+        cargardatosempleadoseleccionado()
+    End Sub
+
+    Public Sub habilitardatos()
+        BloquearDatos(False)
+    End Sub
+
+    Public Sub deshabilitardatos()
+        BloquearDatos(True)
+    End Sub
+
+    Private Sub BloquearDatos(bloquear As Boolean)
+        For Each caja As TextBox In CajasDatos()
+            caja.ReadOnly = bloquear
+        Next
+        chek_repartidor.Enabled = Not bloquear
+        chkControlHorario.Enabled = Not bloquear
+        chkNivelAcceso.Enabled = Not bloquear
+        pic_foto.Enabled = Not bloquear
+        bt_color_empleado.Enabled = Not bloquear
+    End Sub
+
+    Public Sub colorcajatexto()
+        For Each caja As TextBox In CajasDatos()
+            caja.BackColor = color_cajatexto
+        Next
+    End Sub
+
+    Private Function CajasDatos() As TextBox()
+        Return {txt_nombre, txt_apellido, txt_nif, txt_direccion, txt_poblacion, txt_provincia, txt_cp,
+                txt_telefono, txt_movil, txt_ss, txt_mail, txt_banco, txt_cuenta, txt_observaciones}
+    End Function
 
 End Class
 End Namespace
