@@ -145,7 +145,7 @@ Namespace UtilidadesNet
         End Sub
     End Class
 
-    ''' <summary>The screen's working size, and the scaling of a form's controls from one size to another.</summary>
+    ''' <summary>The screen's working size, and the scaling of every control of a form from one size to another.</summary>
     Public Class RedimensionarNet
         Public Sub ObtenerDimensiones(ByRef ancho As Double, ByRef alto As Double)
             ancho = Screen.PrimaryScreen.WorkingArea.Width
@@ -153,7 +153,9 @@ Namespace UtilidadesNet
         End Sub
 
         Public Sub CambiarTamaño(formulario As Form, anchoDesde As Double, altoDesde As Double, anchoHasta As Double, altoHasta As Double, conFormulario As Boolean)
-            formulario.Scale(New SizeF(CSng(anchoHasta / anchoDesde), CSng(altoHasta / altoDesde)))
+            For Each c As Control In formulario.Controls
+                c.Scale(New SizeF(CSng(anchoHasta / anchoDesde), CSng(altoHasta / altoDesde)))
+            Next
         End Sub
     End Class
 

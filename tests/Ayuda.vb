@@ -1,0 +1,113 @@
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+Imports Empleados
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Opens the screen as the start does, on a database of the test's own.</summary>
+Public Class Pantalla
+    Implements IDisposable
+
+    Public ReadOnly Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "empleados-" & Guid.NewGuid().ToString("N") & ".mdb")
+    Public ReadOnly Conexion As OleDb.OleDbConnection
+    Public ReadOnly Form As frmPrincipal
+    ''' <summary>The text of each notice or message box that the test answered.</summary>
+    Public ReadOnly Avisos As New List(Of String)
+
+    ''' <param name="mostrar">Shows the screen with the licence check of its Load left behind.</param>
+    Public Sub New(Optional mostrar As Boolean = True, Optional idioma As String = "ES", Optional sql As String = "")
+        Using db As New SqliteConnection("Data Source=" & Ruta)
+            db.Open()
+            Using cmd As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "Datos.sql")) & sql, db)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Ruta)
+        Conexion.Open()
+        Form = frmPrincipal.Instance(Conexion, "", "", idioma)
+        Form.lanzarPrincipal()
+        If mostrar Then
+            Dim licencia As MethodInfo = GetType(frmPrincipal).GetMethod("CheckLicenseOnLoad", BindingFlags.Instance Or BindingFlags.NonPublic)
+            RemoveHandler Form.Load, DirectCast([Delegate].CreateDelegate(GetType(EventHandler), Form, licencia), EventHandler)
+            Form.Show()
+            Application.DoEvents()
+        End If
+    End Sub
+
+    ''' <summary>One value of the employee table.</summary>
+    Public Function Valor(sql As String) As Object
+        Using db As New SqliteConnection("Data Source=" & Ruta), cmd As New SqliteCommand(sql, db)
+            db.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Public Function Campo(nombre As String) As Object
+        Return GetType(frmPrincipal).GetField(nombre, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Form)
+    End Function
+
+    ''' <summary>What CmdNuevoClick does once its licence limit check lets it through.</summary>
+    Public Sub EmpezarNuevo()
+        Form.limpiarcajas()
+        Form.habilitardatos()
+        Form.bt_aceptar.Visible = True
+        Form.bt_cancelar.Visible = True
+        GetType(frmPrincipal).GetField("_estadoOperacion", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Form, "NUEVO")
+    End Sub
+
+    ''' <summary>Clicks boton, answering the modal window it opens with its button respuesta.</summary>
+    Public Sub Pulsar(boton As Button, Optional respuesta As String = Nothing, Optional alAbrir As Action(Of Form) = Nothing)
+        Responder(AddressOf boton.PerformClick, respuesta, alAbrir)
+    End Sub
+
+    ''' <summary>Runs accion, answering the modal window it opens with its button respuesta.</summary>
+    Public Sub Responder(accion As Action, respuesta As String, Optional alAbrir As Action(Of Form) = Nothing)
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick,
+            Sub()
+                Dim abierto As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot Form AndAlso f.Modal AndAlso f.Visible)
+                If abierto Is Nothing Then Return
+                reloj.Stop()
+                Avisos.Add(TextoDe(abierto))
+                If alAbrir IsNot Nothing Then alAbrir(abierto)
+                Dim elegido As Button = Botones(abierto).Find(Function(b) b.Text = respuesta)
+                If elegido IsNot Nothing Then elegido.PerformClick() Else abierto.Close()
+            End Sub
+        If respuesta IsNot Nothing OrElse alAbrir IsNot Nothing Then reloj.Start()
+        accion()
+        reloj.Dispose()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function TextoDe(ventana As Form) As String
+        Dim mensaje As FieldInfo = ventana.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If mensaje IsNot Nothing Then Return mensaje.GetValue(ventana)
+        Return String.Join(" ", Controles(ventana).ConvertAll(Function(c) c.Text))
+    End Function
+
+    Public Shared Function Controles(padre As Control) As List(Of Control)
+        Dim todos As New List(Of Control)
+        For Each c As Control In padre.Controls
+            todos.Add(c)
+            todos.AddRange(Controles(c))
+        Next
+        Return todos
+    End Function
+
+    Private Shared Function Botones(padre As Control) As List(Of Button)
+        Return Controles(padre).OfType(Of Button).ToList()
+    End Function
+
+    ''' <summary>The panel's button of the employee with that code.</summary>
+    Public Function BotonEmpleado(codigo As Integer) As Button
+        Return Botones(Form.PanelTactil_empleados).Find(Function(b) CStr(b.Tag) = CStr(codigo))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Form.IsDisposed Then Form.Close()
+        If Not Form.IsDisposed Then Form.Dispose()
+        GetType(frmPrincipal).GetField("_instance", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Nothing)
+        Conexion.Close()
+        IO.File.Delete(Ruta)
+    End Sub
+End Class
