@@ -98,7 +98,7 @@ Partial Public Class frmPrincipal
                 ' The new id is taken before the insert and reused below as _idEmpleado, so the
                 ' reload reads back this same row.
                 idempleado = ObtenerCodigoEmpleados() 'le pasas la tabla que contiene la secuencia que quieres coger el dato
-                cadenacampos = "  ('" & idempleado & "'"
+                cadenacampos = "IDEmpleado='" & idempleado & "',"
 
                 ' Each apostrophe is doubled so the SQL literal keeps it. For example, O'Neil is
                 ' written as O''Neil.

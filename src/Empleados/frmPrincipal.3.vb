@@ -51,7 +51,7 @@ Partial Public Class frmPrincipal
 
             ' This is set before the prompt, so it stays True even if the user cancels.
             _eliminarPendiente = True
-            sql = sql & "" & 1 & ""
+            sql = sql & "Borrado=" & 1 & ""
 
             resp = MsgBox(" " + _nombreEmpleado + "   " + frases.ELIMINAR_REGISTRO, MsgBoxStyle.OkCancel)
             ' A value of 1 is MsgBoxResult.Ok. Cancel skips the update.

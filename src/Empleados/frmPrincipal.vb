@@ -96,6 +96,7 @@ Partial Public Class frmPrincipal
             End If
 
             txt_nombre.Text = IIf(IsDBNull(m_dataReader("nombre")), "", m_dataReader("nombre"))
+            _nombreEmpleado = txt_nombre.Text
             txt_apellido.Text = IIf(IsDBNull(m_dataReader("apellidos")), "", m_dataReader("apellidos"))
             txt_direccion.Text = IIf(IsDBNull(m_dataReader("direccion")), "", m_dataReader("direccion"))
             txt_poblacion.Text = IIf(IsDBNull(m_dataReader("poblacion")), "", m_dataReader("poblacion"))
