@@ -55,25 +55,33 @@ Public Class Pantalla
         GetType(frmPrincipal).GetField("_estadoOperacion", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Form, "NUEVO")
     End Sub
 
-    ''' <summary>Clicks boton, answering the modal window it opens with its button respuesta.</summary>
-    Public Sub Pulsar(boton As Button, Optional respuesta As String = Nothing, Optional alAbrir As Action(Of Form) = Nothing)
-        Responder(AddressOf boton.PerformClick, respuesta, alAbrir)
+    ''' <summary>Called with each modal window before it is answered.</summary>
+    Public AlAbrir As Action(Of Form)
+
+    ''' <summary>Clicks control, answering each modal window it opens with the first of its buttons named in respuestas.</summary>
+    Public Sub Pulsar(control As Control, ParamArray respuestas() As String)
+        If TypeOf control Is Button Then
+            Responder(AddressOf DirectCast(control, Button).PerformClick, respuestas)
+        Else
+            Responder(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty}), respuestas)
+        End If
     End Sub
 
-    ''' <summary>Runs accion, answering the modal window it opens with its button respuesta.</summary>
-    Public Sub Responder(accion As Action, respuesta As String, Optional alAbrir As Action(Of Form) = Nothing)
+    ''' <summary>Runs accion, answering each modal window it opens with the first of its buttons named in respuestas.</summary>
+    Public Sub Responder(accion As Action, ParamArray respuestas() As String)
+        Dim atendidas As New List(Of Form)
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick,
             Sub()
-                Dim abierto As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot Form AndAlso f.Modal AndAlso f.Visible)
-                If abierto Is Nothing Then Return
-                reloj.Stop()
-                Avisos.Add(TextoDe(abierto))
-                If alAbrir IsNot Nothing Then alAbrir(abierto)
-                Dim elegido As Button = Botones(abierto).Find(Function(b) b.Text = respuesta)
-                If elegido IsNot Nothing Then elegido.PerformClick() Else abierto.Close()
+                Dim abierta As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot Form AndAlso f.Modal AndAlso f.Visible AndAlso Not atendidas.Contains(f))
+                If abierta Is Nothing Then Return
+                atendidas.Add(abierta)
+                Avisos.Add(TextoDe(abierta))
+                If AlAbrir IsNot Nothing Then AlAbrir(abierta)
+                Dim elegido As Button = Botones(abierta).Find(Function(b) respuestas.Contains(b.Text))
+                If elegido IsNot Nothing Then elegido.PerformClick() Else abierta.Close()
             End Sub
-        If respuesta IsNot Nothing OrElse alAbrir IsNot Nothing Then reloj.Start()
+        reloj.Start()
         accion()
         reloj.Dispose()
         Application.DoEvents()

@@ -78,9 +78,9 @@ Partial Public Class frmPrincipal
                     ' The picture is loaded only when the file exists in the Imagenes folder under
                     ' the startup path. _rutaFoto still takes the stored name when the file is
                     ' missing.
-                    If IO.File.Exists(Application.StartupPath & "\Imagenes\" & m_dataReader("imagen")) Then
+                    If IO.File.Exists(Application.StartupPath & PATH_IMAGEN_EMPLEADO & m_dataReader("imagen")) Then
                         ' Image.FromFile keeps the file open until the image is disposed.
-                        pic_foto.Image = Image.FromFile(Application.StartupPath & "\Imagenes\" & m_dataReader("imagen"))
+                        pic_foto.Image = Image.FromFile(Application.StartupPath & PATH_IMAGEN_EMPLEADO & m_dataReader("imagen"))
                     End If
                 End If
 
