@@ -110,7 +110,9 @@ Partial Public Class frmPrincipal
                 bt_ce.Click, _
                 Button10.Click, Button9.Click, Button11.Click, Button13.Click, _
                 Button14.Click, Button15.Click, Button16.Click, Button17.Click, _
-                Button24.Click, Button25.Click, Button26.Click, Button27.Click, Button28.Click, Button33.Click, Button5.Click, Button32.Click
+                Button24.Click, Button25.Click, Button26.Click, Button27.Click, Button28.Click, Button33.Click, Button5.Click, Button32.Click, _
+                Button2.Click, Button6.Click, Button7.Click, Button8.Click, Button12.Click, Button18.Click, Button19.Click, Button20.Click, _
+                Button21.Click, Button22.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button34.Click, Button35.Click, Button36.Click
 
         EscribirTeclado(sender)
     End Sub
@@ -124,14 +126,17 @@ Partial Public Class frmPrincipal
             If Me._activeTextBox.SelectionLength = Me._activeTextBox.Text.Length Then : Me._activeTextBox.Text = "" : End If
             Me._activeTextBox.SelectionStart = Me._activeTextBox.Text.Length
             Dim boton = DirectCast(tecla, Button)
-            If boton.Tag > 1 Then
-                ' Tag "S" maps to backspace code 8 and Tag "I" to space code 32.
-                If boton.Tag = "S" Then
+            If Len(boton.Tag) > 1 Then
+                ' Tag "bck" maps to backspace code 8 and Tag "br_esp" to space code 32.
+                If boton.Tag = "bck" Then
                     letra = 8
                 Else
-                    If boton.Tag = "I" Then
+                    If boton.Tag = "br_esp" Then
                         letra = 32
-
+                    Else
+                        ' Tag "CE" empties the box; code 13 then types nothing.
+                        letra = 13
+                        If Me._activeTextBox.ReadOnly = False Then Me._activeTextBox.Text = ""
                     End If
                 End If
             Else
