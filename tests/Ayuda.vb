@@ -8,7 +8,8 @@ Imports Empleados
 Public Class Pantalla
     Implements IDisposable
 
-    Public ReadOnly Ruta As String = IO.Path.Combine(IO.Path.GetTempPath(), "empleados-" & Guid.NewGuid().ToString("N") & ".mdb")
+    Public ReadOnly Carpeta As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "empleados-" & Guid.NewGuid().ToString("N"))).FullName
+    Public ReadOnly Ruta As String = IO.Path.Combine(Carpeta, "Datos.mdb")
     Public ReadOnly Conexion As OleDb.OleDbConnection
     Public ReadOnly Form As frmPrincipal
     ''' <summary>The text of each notice or message box that the test answered.</summary>
@@ -22,7 +23,7 @@ Public Class Pantalla
                 cmd.ExecuteNonQuery()
             End Using
         End Using
-        Conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Ruta)
+        Conexion = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Ruta.Replace("/", "\"))
         Conexion.Open()
         Form = frmPrincipal.Instance(Conexion, "", "", idioma)
         Form.lanzarPrincipal()
@@ -116,6 +117,6 @@ Public Class Pantalla
         If Not Form.IsDisposed Then Form.Dispose()
         GetType(frmPrincipal).GetField("_instance", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Nothing)
         Conexion.Close()
-        IO.File.Delete(Ruta)
+        IO.Directory.Delete(Carpeta, True)
     End Sub
 End Class

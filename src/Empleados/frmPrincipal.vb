@@ -212,6 +212,10 @@ Partial Public Class frmPrincipal
         deshabilitardatos()
     End Sub
 
+    Private Sub OnSalirClick(sender As Object, e As EventArgs) Handles bt_salir.Click
+        Me.Close()
+    End Sub
+
     '********************************************************************************
     '******************************* PANTALLA INICIAL **************************************
     '********************************************************************************
