@@ -50,7 +50,6 @@ Namespace BotonAyuda
 
         Public Sub New()
             Text = "?"
-            Size = New Size(60, 60)
         End Sub
 
         Protected Overrides Sub OnClick(e As EventArgs)
