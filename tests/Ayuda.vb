@@ -53,6 +53,7 @@ Public Class Pantalla
         Form.habilitardatos()
         Form.bt_aceptar.Visible = True
         Form.bt_cancelar.Visible = True
+        Form.bt_aceptar.Location = Form.bt_salir.Location
         GetType(frmPrincipal).GetField("_estadoOperacion", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Form, "NUEVO")
     End Sub
 
@@ -105,6 +106,11 @@ Public Class Pantalla
 
     Private Shared Function Botones(padre As Control) As List(Of Button)
         Return Controles(padre).OfType(Of Button).ToList()
+    End Function
+
+    ''' <summary>The control of the button panel that a click in the middle of boton reaches.</summary>
+    Public Function AlPulsarEn(boton As Button) As Control
+        Return Form.Panel1.GetChildAtPoint(New Point(boton.Left + boton.Width \ 2, boton.Top + boton.Height \ 2), GetChildAtPointSkip.Invisible)
     End Function
 
     ''' <summary>The panel's button of the employee with that code.</summary>

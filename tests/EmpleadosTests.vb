@@ -32,9 +32,11 @@ Public Class EmpleadosTests
     Public Sub AceptarGuardaElNuevoEmpleadoConElCodigoSiguiente()
         Using p As New Pantalla()
             p.EmpezarNuevo()
+            Assert.Same(p.Form.bt_aceptar, p.AlPulsarEn(p.Form.bt_aceptar))
             p.Form.txt_nombre.Text = "Ana"
             p.Form.txt_mail.Text = "ana@tienda.es"
             p.Pulsar(p.Form.bt_aceptar)
+            Assert.True(p.Form.bt_salir.Visible)
             Assert.Equal("Ana", p.Valor("select Nombre from Empleados where IDEmpleado = 2"))
             Assert.Equal("Es un dato necesario", p.Valor("select Apellido from Empleados where IDEmpleado = 2"))
             Assert.Equal("ana@tienda.es", p.Valor("select Email from Empleados where IDEmpleado = 2"))
@@ -59,14 +61,17 @@ Public Class EmpleadosTests
 
     <Fact>
     Public Sub ModificarActualizaLaFilaDelEmpleadoMostrado()
-        Using p As New Pantalla(sql:=DOS_EMPLEADOS)
+        Using p As New Pantalla(sql:=DOS_EMPLEADOS & "UPDATE Empleados SET ImagenPeq = 'marta.png', ColorEmpleado = '-16711936' WHERE IDEmpleado = 3;")
             p.Pulsar(p.BotonEmpleado(3))
             p.Pulsar(p.Form.cmdmodificar)
             Assert.False(p.Form.txt_nombre.ReadOnly)
+            Assert.Same(p.Form.bt_aceptar, p.AlPulsarEn(p.Form.bt_aceptar))
             p.Form.txt_telefono.Text = "699000111"
             p.Form.chek_repartidor.Checked = True
             p.Pulsar(p.Form.bt_aceptar)
             Assert.Equal("699000111", p.Valor("select Telefono from Empleados where IDEmpleado = 3"))
+            Assert.Equal("marta.png", p.Valor("select ImagenPeq from Empleados where IDEmpleado = 3"))
+            Assert.Equal("-16711936", p.Valor("select ColorEmpleado from Empleados where IDEmpleado = 3"))
             Assert.Equal("Luis", p.Valor("select Nombre from Empleados where IDEmpleado = 2"))
             Assert.Equal("699000111", p.Form.txt_telefono.Text)
             Assert.True(p.Form.chek_repartidor.Checked)

@@ -41,6 +41,9 @@ Public Class FotoColorTests
             p.Form.limpiarcajas()
             p.Pulsar(p.BotonEmpleado(2))
             Assert.NotNull(p.Form.pic_foto.Image)
+            p.Pulsar(p.BotonEmpleado(1))
+            Assert.Null(p.Form.pic_foto.Image)
+            Assert.Equal("", p.Form.pic_foto.Tag)
         End Using
         IO.File.Delete(copia)
         IO.File.Delete(foto)
@@ -79,6 +82,9 @@ Public Class FotoColorTests
             p.Pulsar(p.BotonEmpleado(2))
             Assert.Equal(verde.ToArgb, p.Form.bt_color_empleado.BackColor.ToArgb)
             Assert.Equal(verde.ToArgb, p.BotonEmpleado(2).BackColor.ToArgb)
+            p.EmpezarNuevo()
+            p.Pulsar(p.Form.bt_aceptar)
+            Assert.Equal(CStr(Color.White.ToArgb), p.Valor("select ColorEmpleado from Empleados where IDEmpleado = 3"))
         End Using
     End Sub
 End Class

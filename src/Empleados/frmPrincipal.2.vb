@@ -153,8 +153,7 @@ Partial Public Class frmPrincipal
         End If
 
         If _estadoOperacion = COMANDO_UPDATE Then
-            ' If no new photo was picked, nombrefoto stays empty and ImagenPeq is overwritten with
-            ' an empty value.
+            ' If no new photo was picked, ImagenPeq keeps the stored name.
             If pic_foto.Tag <> "" Then
                 On Error Resume Next
                 rutafotoorigen = pic_foto.Tag
@@ -162,6 +161,7 @@ Partial Public Class frmPrincipal
                 FileCopy(rutafotoorigen, Application.StartupPath & PATH_IMAGEN_EMPLEADO & nombrefoto)
                 On Error GoTo 0
             Else
+                nombrefoto = _rutaFoto
 
             End If
 

@@ -64,15 +64,21 @@ Partial Public Class frmPrincipal
                 ' The stored colour is read as an ARGB integer and its alpha is forced to 255, so
                 ' the button is always opaque whatever alpha was saved.
                 bt_color_empleado.BackColor = Color.FromArgb(255, Color.FromArgb(m_dataReader("color")))
+                bt_color_empleado.Tag = m_dataReader("color").ToString
                 _tagColorEmpleado = bt_color_empleado.Tag
             Else
                 bt_color_empleado.BackColor = color_boton
+                bt_color_empleado.Tag = ""
                 _tagColorEmpleado = bt_color_empleado.Tag
             End If
 
 
-            ' A null image leaves both pic_foto and _rutaFoto as they were before this load.
+            ' The previous picture and any picked path are cleared, so an employee with no photo
+            ' shows none and a null image leaves _rutaFoto empty.
+            pic_foto.Image = Nothing
+            pic_foto.Tag = ""
             If IsDBNull(m_dataReader("imagen")) Then
+                _rutaFoto = ""
             Else
                 If m_dataReader("imagen").ToString.Length > 0 Then
                     ' The picture is loaded only when the file exists in the Imagenes folder under
@@ -194,6 +200,7 @@ Partial Public Class frmPrincipal
         pic_foto.Tag = ""
 
         bt_color_empleado.BackColor = color_boton
+        bt_color_empleado.Tag = ""
         bt_color_empleado.FlatAppearance.BorderSize = 0
 
         chkControlHorario.Checked = True
@@ -273,6 +280,8 @@ Partial Public Class frmPrincipal
         chkNivelAcceso.Enabled = Not bloquear
         pic_foto.Enabled = Not bloquear
         bt_color_empleado.Enabled = Not bloquear
+        ' While an edit is open Aceptar stands in Salir's place, so Salir is hidden.
+        bt_salir.Visible = bloquear
     End Sub
 
     Public Sub colorcajatexto()
