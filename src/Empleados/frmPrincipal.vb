@@ -60,15 +60,14 @@ Partial Public Class frmPrincipal
         Do While m_dataReader.Read()
             '--------------------------------------------------------------------
 
+            bt_color_empleado.Tag = m_dataReader("color").ToString
             If m_dataReader("color").ToString.Length > 0 Then
                 ' The stored colour is read as an ARGB integer and its alpha is forced to 255, so
                 ' the button is always opaque whatever alpha was saved.
                 bt_color_empleado.BackColor = Color.FromArgb(255, Color.FromArgb(m_dataReader("color")))
-                bt_color_empleado.Tag = m_dataReader("color").ToString
                 _tagColorEmpleado = bt_color_empleado.Tag
             Else
                 bt_color_empleado.BackColor = color_boton
-                bt_color_empleado.Tag = ""
                 _tagColorEmpleado = bt_color_empleado.Tag
             End If
 
