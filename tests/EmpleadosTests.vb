@@ -61,7 +61,7 @@ Public Class EmpleadosTests
 
     <Fact>
     Public Sub ModificarActualizaLaFilaDelEmpleadoMostrado()
-        Using p As New Pantalla(sql:=DOS_EMPLEADOS & "UPDATE Empleados SET ImagenPeq = 'marta.png', ColorEmpleado = '-16711936' WHERE IDEmpleado = 3;")
+        Using p As New Pantalla(sql:=DOS_EMPLEADOS & "UPDATE Empleados SET ImagenPeq = 'marta.png', ColorEmpleado = '-16711936', Activo = 'S', FOTO = 'C:\Fotos\O''Neil.jpg', IDEmpleadoOficial = 'E-03' WHERE IDEmpleado = 3;")
             p.Pulsar(p.BotonEmpleado(3))
             p.Pulsar(p.Form.cmdmodificar)
             Assert.False(p.Form.txt_nombre.ReadOnly)
@@ -72,6 +72,8 @@ Public Class EmpleadosTests
             Assert.Equal("699000111", p.Valor("select Telefono from Empleados where IDEmpleado = 3"))
             Assert.Equal("marta.png", p.Valor("select ImagenPeq from Empleados where IDEmpleado = 3"))
             Assert.Equal("-16711936", p.Valor("select ColorEmpleado from Empleados where IDEmpleado = 3"))
+            Assert.Equal({"S", "C:\Fotos\O'Neil.jpg", "E-03"}, {p.Valor("select Activo from Empleados where IDEmpleado = 3"),
+                          p.Valor("select FOTO from Empleados where IDEmpleado = 3"), p.Valor("select IDEmpleadoOficial from Empleados where IDEmpleado = 3")})
             Assert.Equal("Luis", p.Valor("select Nombre from Empleados where IDEmpleado = 2"))
             Assert.Equal("699000111", p.Form.txt_telefono.Text)
             Assert.True(p.Form.chek_repartidor.Checked)

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 Public Class FotoColorTests
     ''' <summary>The file dialog's answer: the file name typed into its name box.</summary>
-    Private Shared Function Elegir(archivo As String) As Action(Of Form)
+    Friend Shared Function Elegir(archivo As String) As Action(Of Form)
         Return Sub(f)
                    Dim nombre As ComboBox = Pantalla.Controles(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.Text = "")
                    If nombre IsNot Nothing Then nombre.Text = archivo

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Mono.Data.Sqlite
 Imports Empleados
 
@@ -53,6 +54,14 @@ Public Class PantallaTests
             Assert.Equal("DATOS", p.Form.obtenerNombreBD())
             Dim informes As OleDb.OleDbConnection = p.Campo("_reportConnection")
             Assert.Equal(IO.Path.Combine(Application.StartupPath, "bases", "Datos.mdb"), informes.DataSource)
+
+            ' A file that is not a database is refused with a message, and the open base stays.
+            Dim rota As String = IO.Path.Combine(p.Carpeta, "Rota.mdb")
+            IO.File.WriteAllText(rota, "no es una base de datos")
+            p.AlAbrir = FotoColorTests.Elegir(rota)
+            p.Responder(Sub() GetType(frmPrincipal).GetMethod("SelectDatabaseFile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.Form, Nothing), "Open", "OK")
+            Assert.StartsWith("Error: No se ha podido abrir la Base de Datos. ", p.Avisos.Last)
+            Assert.Equal("DATOS", p.Form.obtenerNombreBD())
         End Using
     End Sub
 

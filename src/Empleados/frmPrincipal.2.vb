@@ -173,6 +173,11 @@ Partial Public Class frmPrincipal
 
             _tagColorEmpleado = bt_color_empleado.Tag
 
+            ' Activo, FOTO and IDEmpleadoOficial keep the stored values, apostrophes doubled.
+            _rtaprogramatic = Replace(_activoEmpleado, "'", "''")
+            rutafoto = Replace(_fotoEmpleado, "'", "''")
+            _idempleadooficial = Replace(_idOficialEmpleado, "'", "''")
+
             If txt_apellido.Text = "" Then
                 txt_apellido.Text = "Es un dato necesario"
             End If

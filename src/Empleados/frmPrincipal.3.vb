@@ -12,8 +12,8 @@ Partial Public Class frmPrincipal
             Dim codigo As Long = IIf(IsDBNull(dtr.Item(frases.ULTIMO_CODIGO)), 0, dtr.Item(frases.ULTIMO_CODIGO))
             If codigo > 0 Then
                 ' Both counters must be present for the next code to be counter + 1 (counter 41
-                ' gives 42). No row, or a null, zero or negative last code, gives 1.
-                codigoempleados = IIf(IsDBNull(dtr.Item(frases.CONTADOR_EMPLEADOS)), 1, dtr.Item(frases.CONTADOR_EMPLEADOS) + 1)
+                ' gives 42). No row, a null counter, or a null, zero or negative last code, gives 1.
+                codigoempleados = If(IsDBNull(dtr.Item(frases.CONTADOR_EMPLEADOS)), 1, dtr.Item(frases.CONTADOR_EMPLEADOS) + 1)
             End If
         End If
         dtr.Close()

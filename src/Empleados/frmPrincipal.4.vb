@@ -248,13 +248,10 @@ Partial Public Class frmPrincipal
                 If archivo.Length > 0 Then
                     Str2 = "Provider=Microsoft.Jet.Oledb.4.0;Data Source=" & archivo
                     'Instanciamos la conexion 
-                    _conexionOleDb = New OleDb.OleDbConnection(Str2)
-                    Try
-                        ' If Open fails, the new connection still replaces the previous one and
-                        ' stays closed, with no message shown.
-                        _conexionOleDb.Open()
-                    Catch ex As Exception
-                    End Try
+                    Dim conexionNueva As New OleDb.OleDbConnection(Str2)
+                    ' If Open fails, the message below is shown and the previous connection stays.
+                    conexionNueva.Open()
+                    _conexionOleDb = conexionNueva
                 End If
             Catch ex As Exception
                 MessageBox.Show("Error: No se ha podido abrir la Base de Datos. " & ex.Message)

@@ -22,6 +22,9 @@ Partial Public Class frmPrincipal
     Dim _avisoOrigen As String
     Dim _eliminarPendiente As Boolean
     Dim _nombreEmpleado As String
+    Dim _activoEmpleado As String
+    Dim _fotoEmpleado As String
+    Dim _idOficialEmpleado As String
 
     Const COMANDO_INSERT As String = "NUEVO"
     Const COMANDO_UPDATE As String = "EDITAR"
@@ -120,6 +123,11 @@ Partial Public Class frmPrincipal
             chkControlHorario.Checked = IIf(m_dataReader("controlhorario") = 1, True, False)
 
             chkNivelAcceso.Checked = IIf(m_dataReader("nivelacceso") = 1, True, False)
+
+            ' Not shown on the screen, but kept so that Modificar writes them back unchanged.
+            _activoEmpleado = m_dataReader("activo").ToString
+            _fotoEmpleado = m_dataReader("foto").ToString
+            _idOficialEmpleado = m_dataReader("idempleadooficial").ToString
 
 
         Loop

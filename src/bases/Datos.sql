@@ -39,7 +39,8 @@ CREATE VIEW clientes AS SELECT
     Nombre AS nombre, Apellido AS apellidos, Direccion AS direccion, Poblacion AS poblacion,
     Provincia AS provincia, Cp AS cp, Nif AS nif, Email AS mail, Telefono AS telefono, Movil AS movil,
     SS AS ss, Observaciones AS observaciones, Banco AS banco, Cuenta AS cuenta,
-    ControlHorarioActivado AS controlhorario, NivelAcceso AS nivelacceso
+    ControlHorarioActivado AS controlhorario, NivelAcceso AS nivelacceso,
+    Activo AS activo, FOTO AS foto, IDEmpleadoOficial AS idempleadooficial
 FROM Empleados;
 
 -- The translation of each text of the screen into the language it is started with.
