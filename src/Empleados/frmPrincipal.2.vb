@@ -30,8 +30,8 @@ Partial Public Class frmPrincipal
         Dim _idempleadooficial As String = ""
 
 
-        ' If HasNombre() returns True, nothing is written and the buttons are not swapped, but the
-        ' shared steps at the end of the method still lock the form.
+        ' If HasNombre() returns True, nothing is written and the buttons are not swapped, and the
+        ' form stays open for editing so the name can be corrected.
         If _estadoOperacion = COMANDO_INSERT Then
             'AÑADO UN REGISTRO A LA TABLA DE EMPLEADOS
             If HasNombre() = False Then
@@ -148,6 +148,7 @@ Partial Public Class frmPrincipal
                 cmdnuevo.Visible = True
                 cmdeliminar.Visible = True
                 cmdmodificar.Visible = True
+                ok = True
 
             End If
         End If
@@ -236,14 +237,16 @@ Partial Public Class frmPrincipal
             cmdnuevo.Visible = True
             cmdmodificar.Visible = True
             cmdeliminar.Visible = True
+            ok = True
 
         End If
 
-        ' These steps run in every state, including when the insert was blocked by HasNombre().
+        ' These steps run in every state. The fields are locked only once a row was saved, so an
+        ' insert blocked by HasNombre() leaves them open to correct the name.
         colorcajatexto()
         txt_nombre.Focus()
         txt_nombre.BackColor = color_resalto
-        deshabilitardatos()
+        If ok Then deshabilitardatos()
 
     End Sub
 
