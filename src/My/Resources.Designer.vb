@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Namespace App.Services
+Namespace My.Resources
     
     '''<summary>
     '''  A strongly-typed resource class, for looking up localized strings, etc.
@@ -10,7 +10,7 @@ Namespace App.Services
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
      Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
-    Friend Module Resources2
+    Friend Module Resources
         
         Private resourceMan As Global.System.Resources.ResourceManager
         
@@ -23,7 +23,7 @@ Namespace App.Services
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Empleados.Resources", GetType(Resources2).Assembly)
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Empleados.Resources", GetType(Resources).Assembly)
                     resourceMan = temp
                 End If
                 Return resourceMan
