@@ -30,7 +30,7 @@ Partial Public Class frmPrincipal
         Return datosCorrecto
     End Function
 
-    Private Sub ValidateLicense(sender As Object, e As EventArgs) Handles cmdeliminar.Click
+    Private Sub CmdEliminarClick(sender As Object, e As EventArgs) Handles cmdeliminar.Click
 
         ' When the licence type is "MESPERIODO", only the expired-licence notice is shown, and the
         ' method returns before any deletion or prompt.
@@ -156,9 +156,9 @@ Partial Public Class frmPrincipal
     End Sub
 
     ''' <summary>
-    ''' Each KeyPress handler is named for the field it moves to. The Handles clause names the field
-    ''' being typed in. Enter (13) or Tab (9) advances through name, surname, NIF, address, town,
-    ''' province, postcode, phone, mobile, SS, mail, bank, account, notes and finally Accept.
+    ''' Each KeyPress handler is named for the field being typed in. Enter (13) or Tab (9) advances
+    ''' through name, surname, NIF, address, town, province, postcode, phone, mobile, SS, mail,
+    ''' bank, account, notes and finally Accept.
     ''' </summary>
     Private Sub OnNombreKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_nombre.KeyPress
 
@@ -173,11 +173,11 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnNombreTextChangedBlank(sender As Object, e As EventArgs) Handles txt_nombre.Click, txt_nombre.Enter
+    Private Sub OnNombreEnter(sender As Object, e As EventArgs) Handles txt_nombre.Click, txt_nombre.Enter
 
     End Sub
 
-    Private Sub OnNifKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_apellido.KeyPress
+    Private Sub OnApellidoKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_apellido.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -189,16 +189,16 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnApellidoEnterBlank(sender As Object, e As EventArgs) Handles txt_apellido.Click, txt_apellido.Enter
+    Private Sub OnApellidoEnter(sender As Object, e As EventArgs) Handles txt_apellido.Click, txt_apellido.Enter
 
 
     End Sub
 
-    Private Sub OnApellidoLeaveBlank(sender As Object, e As EventArgs) Handles txt_nif.Click, txt_nif.Enter
+    Private Sub OnNifEnter(sender As Object, e As EventArgs) Handles txt_nif.Click, txt_nif.Enter
 
     End Sub
 
-    Private Sub OnDireccionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_nif.KeyPress
+    Private Sub OnNifKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_nif.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -210,7 +210,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnPoblacionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_direccion.KeyPress
+    Private Sub OnDireccionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_direccion.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -222,16 +222,16 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnPoblacionEnterBlank(sender As Object, e As EventArgs) Handles txt_direccion.Click, txt_direccion.Enter
+    Private Sub OnDireccionEnter(sender As Object, e As EventArgs) Handles txt_direccion.Click, txt_direccion.Enter
 
 
     End Sub
 
-    Private Sub OnPoblacionLeaveBlank(sender As Object, e As EventArgs) Handles txt_poblacion.Click, txt_poblacion.Enter
+    Private Sub OnPoblacionEnter(sender As Object, e As EventArgs) Handles txt_poblacion.Click, txt_poblacion.Enter
 
     End Sub
 
-    Private Sub OnProvinciaKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_poblacion.KeyPress
+    Private Sub OnPoblacionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_poblacion.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -244,7 +244,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnTelefonoKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cp.KeyPress
+    Private Sub OnCpKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cp.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -256,16 +256,16 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnTelefonoEnterBlank(sender As Object, e As EventArgs) Handles txt_cp.Click, txt_cp.Enter
+    Private Sub OnCpEnter(sender As Object, e As EventArgs) Handles txt_cp.Click, txt_cp.Enter
 
     End Sub
 
-    Private Sub OnTelefonoLeaveBlank(sender As Object, e As EventArgs) Handles txt_provincia.Click, txt_provincia.Enter
+    Private Sub OnProvinciaEnter(sender As Object, e As EventArgs) Handles txt_provincia.Click, txt_provincia.Enter
 
 
     End Sub
 
-    Private Sub OnCpKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_provincia.KeyPress
+    Private Sub OnProvinciaKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_provincia.KeyPress
 
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
@@ -278,7 +278,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnMovilKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_telefono.KeyPress
+    Private Sub OnTelefonoKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_telefono.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -303,15 +303,15 @@ Partial Public Class frmPrincipal
         End If
 
     End Sub
-    Private Sub OnMovilEnterBlank(sender As Object, e As EventArgs) Handles txt_telefono.Click, txt_telefono.Enter
+    Private Sub OnTelefonoEnter(sender As Object, e As EventArgs) Handles txt_telefono.Click, txt_telefono.Enter
 
     End Sub
 
-    Private Sub OnMovilLeaveBlank(sender As Object, e As EventArgs) Handles txt_movil.Click, txt_movil.Enter
+    Private Sub OnMovilEnter(sender As Object, e As EventArgs) Handles txt_movil.Click, txt_movil.Enter
 
     End Sub
 
-    Private Sub OnSsKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_movil.KeyPress
+    Private Sub OnMovilKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_movil.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
 
@@ -335,10 +335,10 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnSsEnterBlank(sender As Object, e As EventArgs) Handles txt_ss.Click, txt_ss.Enter
+    Private Sub OnSsEnter(sender As Object, e As EventArgs) Handles txt_ss.Click, txt_ss.Enter
     End Sub
 
-    Private Sub OnMailKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_ss.KeyPress
+    Private Sub OnSsKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_ss.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
             txt_mail.Focus()
@@ -361,12 +361,12 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnMailEnterBlank(sender As Object, e As EventArgs) Handles txt_mail.Click, txt_mail.Enter
+    Private Sub OnMailEnter(sender As Object, e As EventArgs) Handles txt_mail.Click, txt_mail.Enter
 
 
     End Sub
 
-    Private Sub OnBancoKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_mail.KeyPress
+    Private Sub OnMailKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_mail.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
             txt_banco.Focus()
@@ -376,7 +376,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub OnCuentaKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_banco.KeyPress
+    Private Sub OnBancoKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_banco.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
             txt_cuenta.Focus()
@@ -385,15 +385,15 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub OnCuentaEnterBlank(sender As Object, e As EventArgs) Handles txt_banco.Click, txt_banco.Enter
+    Private Sub OnBancoEnter(sender As Object, e As EventArgs) Handles txt_banco.Click, txt_banco.Enter
 
     End Sub
 
-    Private Sub OnCuentaLeaveBlank(sender As Object, e As EventArgs) Handles txt_cuenta.Click, txt_cuenta.Enter
+    Private Sub OnCuentaEnter(sender As Object, e As EventArgs) Handles txt_cuenta.Click, txt_cuenta.Enter
 
     End Sub
 
-    Private Sub OnObservacionesKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cuenta.KeyPress
+    Private Sub OnCuentaKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cuenta.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
             txt_observaciones.Focus()
@@ -402,12 +402,12 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub OnObservacionesEnterBlank(sender As Object, e As EventArgs) Handles txt_observaciones.Click, txt_observaciones.Enter
+    Private Sub OnObservacionesEnter(sender As Object, e As EventArgs) Handles txt_observaciones.Click, txt_observaciones.Enter
 
     End Sub
 
 
-    Private Sub OnAceptarKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_observaciones.KeyPress
+    Private Sub OnObservacionesKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_observaciones.KeyPress
 
         If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
             bt_aceptar.Focus()

@@ -219,7 +219,7 @@ Partial Public Class frmPrincipal
     '********************************************************************************
     '******************************* CANCELAR OPERACIÓN**************************************
     '********************************************************************************
-    Private Sub CmdSalirClick(sender As Object, e As EventArgs) Handles bt_cancelar.Click
+    Private Sub CmdCancelarClick(sender As Object, e As EventArgs) Handles bt_cancelar.Click
         ' Restores the initial screen before locking the fields. _estadoOperacion is not reset
         ' here.
         PantallaInicial()
