@@ -18,7 +18,7 @@ Partial Public Class frmPrincipal
         Dim cadenacampos As String = ""
         Dim ok As Boolean = False
         Dim nombrefoto As String = ""
-        Dim _rtaprogramatic As String = ""
+        Dim activo As String = ""
         Dim rutafoto As String = ""
         Dim rutafotoorigen As String = ""
 
@@ -27,7 +27,7 @@ Partial Public Class frmPrincipal
         ' InvalidCastException before anything is saved.
         Dim carga As Boolean = Config_BBDD.FICHAJECARGAPORLASENTRADADATO.InnerText
         Dim ControlHorario As Boolean = Config_BBDD.FICHAJECARGAPORLASENTRADADATO.InnerText
-        Dim _idempleadooficial As String = ""
+        Dim idempleadooficial As String = ""
 
 
         ' If HasNombre() returns True, nothing is written and the buttons are not swapped, and the
@@ -122,11 +122,11 @@ Partial Public Class frmPrincipal
                 ' columns receive that text.
                 cadenacampos = cadenacampos & ",EsRepartidor='" & _esRepartidor & "'"
                 cadenacampos = cadenacampos & ",AvisoEntrada='" & False & "'"
-                cadenacampos = cadenacampos & ",Activo='" & _rtaprogramatic & "'"
+                cadenacampos = cadenacampos & ",Activo='" & activo & "'"
                 cadenacampos = cadenacampos & ",FOTO='" & rutafoto & "'"
                 cadenacampos = cadenacampos & ",CargaPorEntradaDato='" & carga & "'"
                 cadenacampos = cadenacampos & ",ControlHorario='" & ControlHorario & "'"
-                cadenacampos = cadenacampos & ",IDEmpleadoOficial='" & _idempleadooficial & "'"
+                cadenacampos = cadenacampos & ",IDEmpleadoOficial='" & idempleadooficial & "'"
 
                 ' The two checkboxes are written as 1 or 0, unlike the flags above, which are
                 ' written as True or False.
@@ -175,9 +175,9 @@ Partial Public Class frmPrincipal
             _tagColorEmpleado = bt_color_empleado.Tag
 
             ' Activo, FOTO and IDEmpleadoOficial keep the stored values, apostrophes doubled.
-            _rtaprogramatic = Replace(_activoEmpleado, "'", "''")
+            activo = Replace(_activoEmpleado, "'", "''")
             rutafoto = Replace(_fotoEmpleado, "'", "''")
-            _idempleadooficial = Replace(_idOficialEmpleado, "'", "''")
+            idempleadooficial = Replace(_idOficialEmpleado, "'", "''")
 
             If txt_apellido.Text = "" Then
                 txt_apellido.Text = "Es un dato necesario"
@@ -219,11 +219,11 @@ Partial Public Class frmPrincipal
             cadenacampos = cadenacampos & ",SS='" & Replace(txt_ss.Text, "'", "''") & "'"
             cadenacampos = cadenacampos & ",EsRepartidor='" & _esRepartidor & "'"
             cadenacampos = cadenacampos & ",AvisoEntrada='" & False & "'"
-            cadenacampos = cadenacampos & ",Activo='" & _rtaprogramatic & "'"
+            cadenacampos = cadenacampos & ",Activo='" & activo & "'"
             cadenacampos = cadenacampos & ",FOTO='" & rutafoto & "'"
             cadenacampos = cadenacampos & ",CargaPorEntradaDato='" & carga & "'"
             cadenacampos = cadenacampos & ",ControlHorario='" & ControlHorario & "'"
-            cadenacampos = cadenacampos & ",IDEmpleadoOficial='" & _idempleadooficial & "'"
+            cadenacampos = cadenacampos & ",IDEmpleadoOficial='" & idempleadooficial & "'"
             cadenacampos = cadenacampos & ",ControlHorarioActivado='" & IIf(chkControlHorario.Checked = True, 1, 0) & "'"
             cadenacampos = cadenacampos & ",NivelAcceso='" & IIf(chkNivelAcceso.Checked = True, 1, 0) & "'"
 

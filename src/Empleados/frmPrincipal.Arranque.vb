@@ -22,7 +22,7 @@ Partial Public Class frmPrincipal
 
     Private Shared _instance As frmPrincipal
 
-    Private _components As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
 
 
     Private Sub HighlightMailBox(sender As Object, e As EventArgs)
@@ -323,8 +323,8 @@ Partial Public Class frmPrincipal
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
-            If disposing AndAlso _components IsNot Nothing Then
-                _components.Dispose()
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)

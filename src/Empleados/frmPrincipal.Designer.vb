@@ -7,9 +7,9 @@ Partial Class frmPrincipal
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me._components = New System.ComponentModel.Container()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmPrincipal))
-        Me.tmrIdiomas = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrIdiomas = New System.Windows.Forms.Timer(Me.components)
         Me.cmdnuevo = New System.Windows.Forms.Button()
         Me.cmdmodificar = New System.Windows.Forms.Button()
         Me.cmdeliminar = New System.Windows.Forms.Button()

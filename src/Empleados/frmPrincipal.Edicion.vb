@@ -43,9 +43,8 @@ Partial Public Class frmPrincipal
             Exit Sub
 
         End If
-        Dim resp As String
+        Dim resp As MsgBoxResult
         Dim sql = ""
-        Dim bucle = ""
         ' Employee id 1 can never be deleted here. It only gets the "no record to delete" message.
         If Not _idEmpleado = 1 Then
 
@@ -54,8 +53,8 @@ Partial Public Class frmPrincipal
             sql = sql & "Borrado=" & 1 & ""
 
             resp = MsgBox(" " + _nombreEmpleado + "   " + frases.ELIMINAR_REGISTRO, MsgBoxStyle.OkCancel)
-            ' A value of 1 is MsgBoxResult.Ok. Cancel skips the update.
-            If resp = 1 Then
+            ' Cancel skips the update.
+            If resp = MsgBoxResult.Ok Then
                 'eliminar linea
                 _conexion.Update_BD_Local(frases.Empleados, sql, "", False, frases.CodEmpNom + _idEmpleado, False, "", "", "", -1)
             End If
@@ -63,8 +62,7 @@ Partial Public Class frmPrincipal
             ' The form returns to its initial screen whether the user confirmed or cancelled.
             PantallaInicial()
         Else
-            Dim result As MsgBoxResult
-            result = MsgBox(frases.NO_REGISTRO_ELIMINAR)
+            MsgBox(frases.NO_REGISTRO_ELIMINAR)
         End If
 
 
