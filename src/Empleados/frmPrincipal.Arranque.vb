@@ -161,7 +161,7 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub OnFormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub ClearInstanceOnClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         _instance = Nothing
     End Sub
 

@@ -88,7 +88,7 @@ Partial Public Class frmPrincipal
         bt_cancelar.Left = cmdeliminar.Left
         bt_aceptar.Left = bt_salir.Left
 
-        _estadoOperacion = "EDITAR"
+        _estadoOperacion = COMANDO_UPDATE
         colorcajatexto()
         txt_nombre.Focus()
         chek_repartidor.ForeColor = Color.Black
@@ -288,7 +288,7 @@ Partial Public Class frmPrincipal
 
         ' Enter and Tab are control characters, so they pass this filter and the focus move above
         ' still happens. In any other state, every character is accepted.
-        If _estadoOperacion = "FALSE" Or _estadoOperacion = "EDITAR" Then
+        If _estadoOperacion = "FALSE" Or _estadoOperacion = COMANDO_UPDATE Then
 
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
@@ -319,7 +319,7 @@ Partial Public Class frmPrincipal
 
         End If
 
-        If _estadoOperacion = "FALSE" Or _estadoOperacion = "EDITAR" Then
+        If _estadoOperacion = "FALSE" Or _estadoOperacion = COMANDO_UPDATE Then
 
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
@@ -345,7 +345,7 @@ Partial Public Class frmPrincipal
 
         End If
 
-        If _estadoOperacion = "FALSE" Or _estadoOperacion = "EDITAR" Then
+        If _estadoOperacion = "FALSE" Or _estadoOperacion = COMANDO_UPDATE Then
 
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False

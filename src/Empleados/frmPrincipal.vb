@@ -165,7 +165,7 @@ Partial Public Class frmPrincipal
             bt_aceptar.Left = bt_salir.Left
 
             ' Marks the pending operation as a new employee rather than an edit.
-            _estadoOperacion = "NUEVO"
+            _estadoOperacion = COMANDO_INSERT
 
             colorcajatexto()
 
