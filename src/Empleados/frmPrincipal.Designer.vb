@@ -98,11 +98,11 @@ Partial Class frmPrincipal
         Me.txt_poblacion = New System.Windows.Forms.TextBox()
         Me.lb_poblacion = New System.Windows.Forms.Label()
         Me.txt_cp = New System.Windows.Forms.TextBox()
-        Me.PostalCodeLabel = New System.Windows.Forms.Label()
+        Me.lb_cp = New System.Windows.Forms.Label()
         Me.txt_provincia = New System.Windows.Forms.TextBox()
         Me.lb_provincia = New System.Windows.Forms.Label()
         Me.txt_nif = New System.Windows.Forms.TextBox()
-        Me.NifLabel = New System.Windows.Forms.Label()
+        Me.lb_nif = New System.Windows.Forms.Label()
         Me.txt_nombre = New System.Windows.Forms.TextBox()
         Me.lb_nombre = New System.Windows.Forms.Label()
         Me.chkControlHorario = New System.Windows.Forms.CheckBox()
@@ -337,11 +337,11 @@ Partial Class frmPrincipal
         Me.PanelFondo.Controls.Add(Me.txt_poblacion)
         Me.PanelFondo.Controls.Add(Me.lb_poblacion)
         Me.PanelFondo.Controls.Add(Me.txt_cp)
-        Me.PanelFondo.Controls.Add(Me.PostalCodeLabel)
+        Me.PanelFondo.Controls.Add(Me.lb_cp)
         Me.PanelFondo.Controls.Add(Me.txt_provincia)
         Me.PanelFondo.Controls.Add(Me.lb_provincia)
         Me.PanelFondo.Controls.Add(Me.txt_nif)
-        Me.PanelFondo.Controls.Add(Me.NifLabel)
+        Me.PanelFondo.Controls.Add(Me.lb_nif)
         Me.PanelFondo.Controls.Add(Me.txt_nombre)
         Me.PanelFondo.Controls.Add(Me.lb_nombre)
         Me.PanelFondo.Controls.Add(Me.lb_proveedores)
@@ -1279,18 +1279,18 @@ Partial Class frmPrincipal
         Me.txt_cp.Size = New System.Drawing.Size(177, 19)
         Me.txt_cp.TabIndex = 273
         '
-        'PostalCodeLabel
+        'lb_cp
         '
-        Me.PostalCodeLabel.AutoSize = True
-        Me.PostalCodeLabel.BackColor = System.Drawing.Color.Transparent
-        Me.PostalCodeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PostalCodeLabel.ForeColor = System.Drawing.Color.Black
-        Me.PostalCodeLabel.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.PostalCodeLabel.Location = New System.Drawing.Point(75, 249)
-        Me.PostalCodeLabel.Name = "lb_cp"
-        Me.PostalCodeLabel.Size = New System.Drawing.Size(51, 28)
-        Me.PostalCodeLabel.TabIndex = 286
-        Me.PostalCodeLabel.Text = "Cod. Pos"
+        Me.lb_cp.AutoSize = True
+        Me.lb_cp.BackColor = System.Drawing.Color.Transparent
+        Me.lb_cp.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lb_cp.ForeColor = System.Drawing.Color.Black
+        Me.lb_cp.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lb_cp.Location = New System.Drawing.Point(75, 249)
+        Me.lb_cp.Name = "lb_cp"
+        Me.lb_cp.Size = New System.Drawing.Size(51, 28)
+        Me.lb_cp.TabIndex = 286
+        Me.lb_cp.Text = "Cod. Pos"
         '
         'txt_provincia
         '
@@ -1325,18 +1325,18 @@ Partial Class frmPrincipal
         Me.txt_nif.Size = New System.Drawing.Size(135, 19)
         Me.txt_nif.TabIndex = 269
         '
-        'NifLabel
+        'lb_nif
         '
-        Me.NifLabel.AutoSize = True
-        Me.NifLabel.BackColor = System.Drawing.Color.Transparent
-        Me.NifLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
-        Me.NifLabel.ForeColor = System.Drawing.Color.Black
-        Me.NifLabel.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.NifLabel.Location = New System.Drawing.Point(711, 186)
-        Me.NifLabel.Name = "lb_nif"
-        Me.NifLabel.Size = New System.Drawing.Size(60, 13)
-        Me.NifLabel.TabIndex = 284
-        Me.NifLabel.Text = "Cta. Bancaria"
+        Me.lb_nif.AutoSize = True
+        Me.lb_nif.BackColor = System.Drawing.Color.Transparent
+        Me.lb_nif.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Me.lb_nif.ForeColor = System.Drawing.Color.Black
+        Me.lb_nif.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lb_nif.Location = New System.Drawing.Point(711, 186)
+        Me.lb_nif.Name = "lb_nif"
+        Me.lb_nif.Size = New System.Drawing.Size(60, 13)
+        Me.lb_nif.TabIndex = 284
+        Me.lb_nif.Text = "Cta. Bancaria"
         '
         'txt_nombre
         '

@@ -4,11 +4,11 @@ Partial Class frmPrincipal
 
     Friend WithEvents lb_poblacion As System.Windows.Forms.Label
     Friend WithEvents txt_cp As System.Windows.Forms.TextBox
-    Friend WithEvents PostalCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents lb_cp As System.Windows.Forms.Label
     Friend WithEvents txt_provincia As System.Windows.Forms.TextBox
     Friend WithEvents lb_provincia As System.Windows.Forms.Label
     Friend WithEvents txt_nif As System.Windows.Forms.TextBox
-    Friend WithEvents NifLabel As System.Windows.Forms.Label
+    Friend WithEvents lb_nif As System.Windows.Forms.Label
     Friend WithEvents txt_nombre As System.Windows.Forms.TextBox
     Friend WithEvents lb_nombre As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
